@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Xml.Linq
 
 Public Class GroupsTests

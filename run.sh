@@ -20,7 +20,19 @@ export MONO_IOMAP=all
 
 if [ "${1:-}" = test ]; then
   dotnet build tests -nologo -v q
-  xvfb-run -a dotnet test tests --no-build -nologo
+  # A private X server for the forms: Xvfb picks a free display itself and names it once it
+  # accepts connections; if it cannot start, its own messages say why.
+  xlog=$(mktemp -d)
+  Xvfb -displayfd 3 -nolisten tcp 3>"$xlog/display" 2>"$xlog/log" &
+  xpid=$!
+  trap 'kill $xpid 2>/dev/null; wait $xpid; rm -rf "$xlog"' EXIT
+  for _ in $(seq 200); do
+    [ -s "$xlog/display" ] || ! kill -0 $xpid 2>/dev/null && break
+    sleep 0.1
+  done
+  [ -s "$xlog/display" ] || { echo "Xvfb did not start:" >&2; cat "$xlog/log" >&2; exit 1; }
+  export DISPLAY=":$(head -n 1 "$xlog/display")"
+  dotnet test tests --no-build -nologo
 else
   dotnet build src -nologo -v q
   exec mono src/bin/Debug/net48/Euro2004.exe

@@ -41,8 +41,8 @@ Public Class frmGroups
     Public xr1 As New XmlTextReader(fs_res)
     ''' <summary>
     ''' This is the index within ListBox1, which lists only the current group's six matches, so it
-    ''' runs 0-5. It becomes a dsRes row once the group offset is added. It is -1 when nothing is
-    ''' selected.
+    ''' runs 0-5. It becomes a dsRes row once the group offset is added. Clearing the list leaves
+    ''' it at the last chosen match.
     ''' </summary>
     Public lb1_sel_idx As Integer
     ''' <summary>
@@ -654,10 +654,10 @@ Public Class frmGroups
 
     ''' <summary>
     ''' The selected index is stored for btnChange, btnShow and btnOK, which read it later. Those
-    ''' handlers use it without checking, so a match must be selected before Change or Show.
+    ''' handlers use it without checking, so the -1 of a cleared list is not stored.
     ''' </summary>
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
-        lb1_sel_idx = ListBox1.SelectedIndex
+        If ListBox1.SelectedIndex <> -1 Then lb1_sel_idx = ListBox1.SelectedIndex
     End Sub
 
     ''' <summary>

@@ -61,7 +61,8 @@ Public Class frmPlayOff
     End Sub
     Private Sub ListBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.SelectedIndexChanged
 
-        ' The index must be a valid row, since -1 would throw.
+        ' Clearing the list leaves no selection (-1), and then there is no row to show.
+        If ListBox1.SelectedIndex = -1 Then Exit Sub
         Label1.Text = dsPlayOff.Tables(1).Rows(ListBox1.SelectedIndex)(7).ToString & vbCrLf & dsPlayOff.Tables(1).Rows(ListBox1.SelectedIndex)(8).ToString & " - " & dsPlayOff.Tables(1).Rows(ListBox1.SelectedIndex)(4).ToString
         Label2.Text = dsPlayOff.Tables(1).Rows(ListBox1.SelectedIndex)(0).ToString & " " & dsPlayOff.Tables(1).Rows(ListBox1.SelectedIndex)(2).ToString & " - " & dsPlayOff.Tables(1).Rows(ListBox1.SelectedIndex)(3).ToString & " " & dsPlayOff.Tables(1).Rows(ListBox1.SelectedIndex)(1).ToString
 

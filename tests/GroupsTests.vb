@@ -99,6 +99,11 @@ Public Class GroupsTests
                 Assert.Equal("12/06(19:45) Spain 0 - 4 Russia", groups.ListBox1.Items(1))
                 ' Level on points with Portugal, Russia goes top on goal difference.
                 Assert.Equal({"Russia 3 2 0 1 6-3 6", "Portugal 3 2 0 1 4-2 6", "Greece 3 1 1 1 4-4 4", "Spain 3 0 1 2 1-6 1"}, Table(groups))
+                ' With the selection that clearing the list takes away, Show keeps the last chosen match.
+                groups.ListBox1.SelectedIndex = 1
+                groups.ListBox1.SelectedIndex = -1
+                groups.btnShow.PerformClick()
+                Assert.Equal("Spain - 0", groups.Label1.Text)
             End Using
             Using again As New frmGroups
                 again.Show()

@@ -58,6 +58,9 @@ Public Class PlayOffTests
                 playOff.btnOK.PerformClick()
                 Assert.False(playOff.Panel1.Visible)
                 Assert.Equal("QF2: France 2 - 2 Greece", playOff.ListBox1.Items(1))
+                ' The selection that clearing the list takes away leaves the shown match as it is.
+                playOff.ListBox1.SelectedIndex = -1
+                Assert.Equal("Portugal 2 - 2 England", playOff.Label2.Text)
             End Using
             Using again As New frmPlayOff
                 again.Show()

@@ -6,6 +6,7 @@ Partial Public Class Form1
 
     'Form overrides dispose to clean up the component list.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then ImageList1.Dispose()
         MyBase.Dispose(disposing)
     End Sub
 

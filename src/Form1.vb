@@ -98,6 +98,7 @@ Partial Public Class Form1
         ' This needs at least one item, because on an empty list index 0 would throw.
         frmSt.ListBox1.SelectedIndex = 0
         frmSt.ShowDialog()
+        frmSt.Dispose()
         i = 0
     End Sub
 
@@ -115,21 +116,25 @@ Partial Public Class Form1
     Private Sub btnGroups_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGroups.Click
         Dim frmGr As New frmGroups
         frmGr.ShowDialog()
+        frmGr.Dispose()
     End Sub
 
     Private Sub btnTeams_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTeams.Click
         Dim frmTm As New frmTeams
         frmTm.ShowDialog()
+        frmTm.Dispose()
     End Sub
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         Dim frmAb As New frmAbout
         frmAb.ShowDialog()
+        frmAb.Dispose()
 
     End Sub
 
     Private Sub btnPlayOff_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlayOff.Click
         Dim frmPl As New frmPlayOff
         frmPl.ShowDialog()
+        frmPl.Dispose()
     End Sub
 End Class

@@ -8,6 +8,7 @@ Partial Class frmTeams
 
     'Form overrides dispose to clean up the component list.
     Protected Overloads Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing Then frmSt.Dispose()
         MyBase.Dispose(disposing)
     End Sub
 

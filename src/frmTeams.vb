@@ -46,7 +46,7 @@ Public Class frmTeams
         End Try
     End Sub
 
-    Private Sub Form4_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTeams_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         PictureBox1.Image = frmSt.ImageList1.Images(1)
         loadXMLData()
         PictureBox3.Image = ImageList1.Images(10)

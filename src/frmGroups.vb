@@ -35,9 +35,9 @@ Public Class frmGroups
     ''' These field initializers open both files when the form is constructed, before Load runs. An
     ''' error while opening surfaces from the constructor, not from the Try in loadXMLData_gr_res.
     ''' </summary>
-    Public fs_group As New FileStream(frmGroups.gr_xml, FileMode.Open)
+    Public fs_group As New FileStream(gr_xml, FileMode.Open)
     Public xr As New XmlTextReader(fs_group)
-    Public fs_res As New FileStream(frmGroups.res_xml, FileMode.Open)
+    Public fs_res As New FileStream(res_xml, FileMode.Open)
     Public xr1 As New XmlTextReader(fs_res)
     ''' <summary>
     ''' This is the index within ListBox1, which lists only the current group's six matches, so it
@@ -698,7 +698,7 @@ Public Class frmGroups
             End Select
             ' Writes the full DataSet back over results.xml, including every earlier change made
             ' in this session. The reader for this path was closed in loadXMLData_gr_res.
-            dsRes.WriteXml(frmGroups.res_xml)
+            dsRes.WriteXml(res_xml)
             ' Refills ListBox1 from the updated rows in the same line format used by the group
             ' handlers.
             ListBox1.Items.Clear()

@@ -668,7 +668,6 @@ Public Class frmGroups
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Dim i As Integer
         Dim t_s As String
-        Dim t_s1(10) As String
 
         ' This undoes the read-only state set by Show, whichever mode the panel was opened in.
         TextBox1.ReadOnly = False
@@ -705,70 +704,22 @@ Public Class frmGroups
             Select Case select_table
                 Case 1
                     For i = 0 To 5
-                        t_s1(0) = dsRes.Tables(1).Rows(i).Item(4).ToString
-                        t_s1(1) = "("
-                        t_s1(2) = dsRes.Tables(1).Rows(i).Item(5).ToString
-                        t_s1(3) = ") "
-                        t_s1(4) = dsRes.Tables(1).Rows(i).Item(0).ToString
-                        t_s1(5) = " "
-                        t_s1(6) = dsRes.Tables(1).Rows(i).Item(2).ToString
-                        t_s1(7) = " - "
-                        t_s1(8) = dsRes.Tables(1).Rows(i).Item(3).ToString
-                        t_s1(9) = " "
-                        t_s1(10) = dsRes.Tables(1).Rows(i).Item(1).ToString
-
-                        t_s = t_s1(0) + t_s1(1) + t_s1(2) + t_s1(3) + t_s1(4) + t_s1(5) + t_s1(6) + t_s1(7) + t_s1(8) + t_s1(9) + t_s1(10)
+                        t_s = dsRes.Tables(1).Rows(i).Item(4).ToString & "(" & dsRes.Tables(1).Rows(i).Item(5).ToString & ") " & dsRes.Tables(1).Rows(i).Item(0).ToString & " " & dsRes.Tables(1).Rows(i).Item(2).ToString & " - " & dsRes.Tables(1).Rows(i).Item(3).ToString & " " & dsRes.Tables(1).Rows(i).Item(1).ToString
                         ListBox1.Items.Add(t_s)
                     Next
                 Case 2
                     For i = 6 To 11
-                        t_s1(0) = dsRes.Tables(1).Rows(i).Item(4).ToString
-                        t_s1(1) = "("
-                        t_s1(2) = dsRes.Tables(1).Rows(i).Item(5).ToString
-                        t_s1(3) = ") "
-                        t_s1(4) = dsRes.Tables(1).Rows(i).Item(0).ToString
-                        t_s1(5) = " "
-                        t_s1(6) = dsRes.Tables(1).Rows(i).Item(2).ToString
-                        t_s1(7) = " - "
-                        t_s1(8) = dsRes.Tables(1).Rows(i).Item(3).ToString
-                        t_s1(9) = " "
-                        t_s1(10) = dsRes.Tables(1).Rows(i).Item(1).ToString
-
-                        t_s = t_s1(0) + t_s1(1) + t_s1(2) + t_s1(3) + t_s1(4) + t_s1(5) + t_s1(6) + t_s1(7) + t_s1(8) + t_s1(9) + t_s1(10)
+                        t_s = dsRes.Tables(1).Rows(i).Item(4).ToString & "(" & dsRes.Tables(1).Rows(i).Item(5).ToString & ") " & dsRes.Tables(1).Rows(i).Item(0).ToString & " " & dsRes.Tables(1).Rows(i).Item(2).ToString & " - " & dsRes.Tables(1).Rows(i).Item(3).ToString & " " & dsRes.Tables(1).Rows(i).Item(1).ToString
                         ListBox1.Items.Add(t_s)
                     Next
                 Case 3
                     For i = 12 To 17
-                        t_s1(0) = dsRes.Tables(1).Rows(i).Item(4).ToString
-                        t_s1(1) = "("
-                        t_s1(2) = dsRes.Tables(1).Rows(i).Item(5).ToString
-                        t_s1(3) = ") "
-                        t_s1(4) = dsRes.Tables(1).Rows(i).Item(0).ToString
-                        t_s1(5) = " "
-                        t_s1(6) = dsRes.Tables(1).Rows(i).Item(2).ToString
-                        t_s1(7) = " - "
-                        t_s1(8) = dsRes.Tables(1).Rows(i).Item(3).ToString
-                        t_s1(9) = " "
-                        t_s1(10) = dsRes.Tables(1).Rows(i).Item(1).ToString
-
-                        t_s = t_s1(0) + t_s1(1) + t_s1(2) + t_s1(3) + t_s1(4) + t_s1(5) + t_s1(6) + t_s1(7) + t_s1(8) + t_s1(9) + t_s1(10)
+                        t_s = dsRes.Tables(1).Rows(i).Item(4).ToString & "(" & dsRes.Tables(1).Rows(i).Item(5).ToString & ") " & dsRes.Tables(1).Rows(i).Item(0).ToString & " " & dsRes.Tables(1).Rows(i).Item(2).ToString & " - " & dsRes.Tables(1).Rows(i).Item(3).ToString & " " & dsRes.Tables(1).Rows(i).Item(1).ToString
                         ListBox1.Items.Add(t_s)
                     Next
                 Case 4
                     For i = 18 To 23
-                        t_s1(0) = dsRes.Tables(1).Rows(i).Item(4).ToString
-                        t_s1(1) = "("
-                        t_s1(2) = dsRes.Tables(1).Rows(i).Item(5).ToString
-                        t_s1(3) = ") "
-                        t_s1(4) = dsRes.Tables(1).Rows(i).Item(0).ToString
-                        t_s1(5) = " "
-                        t_s1(6) = dsRes.Tables(1).Rows(i).Item(2).ToString
-                        t_s1(7) = " - "
-                        t_s1(8) = dsRes.Tables(1).Rows(i).Item(3).ToString
-                        t_s1(9) = " "
-                        t_s1(10) = dsRes.Tables(1).Rows(i).Item(1).ToString
-
-                        t_s = t_s1(0) + t_s1(1) + t_s1(2) + t_s1(3) + t_s1(4) + t_s1(5) + t_s1(6) + t_s1(7) + t_s1(8) + t_s1(9) + t_s1(10)
+                        t_s = dsRes.Tables(1).Rows(i).Item(4).ToString & "(" & dsRes.Tables(1).Rows(i).Item(5).ToString & ") " & dsRes.Tables(1).Rows(i).Item(0).ToString & " " & dsRes.Tables(1).Rows(i).Item(2).ToString & " - " & dsRes.Tables(1).Rows(i).Item(3).ToString & " " & dsRes.Tables(1).Rows(i).Item(1).ToString
                         ListBox1.Items.Add(t_s)
                     Next
             End Select
